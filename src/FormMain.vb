@@ -43,6 +43,11 @@ Public Class FormMain
 
     Private Sub BackgroundWorkerDataLoad_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerDataLoad.RunWorkerCompleted
 
+        ' A load that failed is reported, as the search then finds nothing.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
+
         ' Called again after loading so the label shows the loaded data's date.
         If e.Cancelled = False Then
             郵便番号データファイル更新日表示()
@@ -106,10 +111,11 @@ Public Class FormMain
         ' Repaints the cleared grid and zero count before the wait and the search.
         Me.Refresh()
 
-        ' Pumps UI messages while the background load runs, so the window stays responsive.
+        ' Pumps UI messages while the background load runs, so the window stays responsive; with
+        ' no load running (the data file is missing) there is nothing to wait for.
         ' Because DoEvents can deliver another Enter key or click, the flag set above must already
         ' be True here.
-        Do Until mobjZipCode.IsLoaded = True
+        Do Until mobjZipCode.IsLoaded = True OrElse Me.BackgroundWorkerDataLoad.IsBusy = False
             Application.DoEvents()
         Loop
 

@@ -12,7 +12,7 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
-    Public Sub データファイルがないと警告してから開く()
+    Public Sub データファイルがないか読めないと警告して検索は待たない()
         Dim strMessage As String = Nothing
         IO.File.Move(mstrZipFilePath, mstrZipFilePath & ".bak")
         Try
@@ -24,8 +24,34 @@ Public Class FormMainTests
                 Assert.Equal("郵便番号データファイルが見つかりません。" & vbCrLf & mstrZipFilePath, strMessage)
                 Assert.Equal(kzZipSearch.My.Application.Info.Title, objDialog.Text)
                 Assert.True(objForm.Visible)
+
+                ' With no load to wait for, a search ends at once; the timer frees a search that waits.
+                Dim blnWaited As Boolean = False
+                Using objTimer As New Timer With {.Interval = 3000}
+                    AddHandler objTimer.Tick, Sub()
+                                                  objTimer.Stop()
+                                                  blnWaited = True
+                                                  objForm.BackgroundWorkerDataLoad.RunWorkerAsync()
+                                              End Sub
+                    objTimer.Start()
+                    WithDialog(Sub() objForm.Button検索.PerformClick())
+                End Using
+                Assert.False(blnWaited)
+                Assert.Equal("該当件数 0 件", objForm.ToolStripStatusLabelMsg.Text)
+            End Using
+
+            ' A file that cannot be read is reported when the load fails.
+            IO.File.WriteAllText(mstrZipFilePath, "13101,""100  "",""1000000""" & vbCrLf)
+            objDialog = WithDialog(Sub()
+                                       objForm = ShowFormMain()
+                                       WaitUntil(Function() objForm.BackgroundWorkerDataLoad.IsBusy = False)
+                                   End Sub)
+            Using objForm
+                Assert.NotNull(objDialog)
+                Assert.Equal(kzZipSearch.My.Application.Info.Title, objDialog.Text)
             End Using
         Finally
+            IO.File.Delete(mstrZipFilePath)
             IO.File.Move(mstrZipFilePath & ".bak", mstrZipFilePath)
         End Try
     End Sub

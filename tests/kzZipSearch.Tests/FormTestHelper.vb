@@ -33,7 +33,7 @@ Module FormTestHelper
         Dim objDialog As Form = Nothing
         Dim objTimer As New Timer With {.Interval = 100}
         AddHandler objTimer.Tick, Sub()
-                                      objDialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) objOpenBefore.Contains(f) = False AndAlso f.Visible)
+                                      objDialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) objOpenBefore.Contains(f) = False AndAlso f.Modal AndAlso f.Visible)
                                       If objDialog Is Nothing Then Return
                                       objTimer.Stop()
                                       Try
